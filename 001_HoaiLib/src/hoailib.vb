@@ -1,0 +1,122 @@
+Option Explicit On
+Option Strict On
+
+Imports System.Windows.Forms
+
+Partial Public Class Honorarberechnung
+
+    Public Sub Load_2002()
+        Try
+            AddTafel01()
+            AddTafel02()
+            AddTafel03()
+            AddTafel04()
+            AddTafel05()
+            AddTafel06()
+            AddTafel07()
+            AddTafel08()
+            AddTafel09()
+            AddTafel10()
+            AddTafel11()
+            AddTafel12()
+            AddTafel13()
+            AddTafel14()
+            AddTafel15()
+            AddTafel16()
+            AddTafel17()
+            AddTafel18()
+            AddTafel19()
+            ' Options are copied only after every table loads; any failure skips the remaining
+            ' tables and the options.
+            For Each LVs In Honorartafeln
+                LVs.InterPolAufNull = InterPolAufNull
+                LVs.EuroStattDM = EuroStattDM
+                LVs.AllowAHO = AllowAHO
+            Next
+        Catch ex As Exception
+            MsgBox("Fehler beim Laden der Tafeln 2002, 96, 91")
+        End Try
+    End Sub
+
+    Public Property RecentFiles() As List(Of RecentFile)
+        Get
+            Return mRecentFiles
+        End Get
+        Set(ByVal value As List(Of RecentFile))
+            Me.mRecentFiles = value
+        End Set
+    End Property
+
+    Private Function TrimFile(ByVal MyFilePath As String, ByVal MySize As Integer) As Object
+        If Len(MyFilePath) > MySize Then
+            Dim Anfang As String = Left(MyFilePath, 1)
+            ' Keeps the first character as the drive letter and drops the first three characters
+            ' ("C:\"), so it assumes a drive-letter path.
+            Dim Ende As String = Right(MyFilePath, Len(MyFilePath) - 3)
+            ' Drops leading folders one at a time until the rest fits or no backslash is left. For
+            ' "C:\a\bb\file.txt" with size 10 the rest goes "a\bb\file.txt", "bb\file.txt",
+            ' "file.txt", giving "C:\...\file.txt".
+            Do While Len(Ende) > MySize AndAlso InStr(Ende, "\") > 0
+                Ende = Right(Ende, Len(Ende) - InStr(Ende, "\"))
+            Loop
+            TrimFile = Anfang & ":\...\" & Ende
+        Else
+            TrimFile = MyFilePath
+        End If
+    End Function
+
+    Private Sub SortRecentFiles()
+        Dim toRemove As Integer = 0
+        Dim anEntry As New RecentFile
+        anEntry.MRU_FileLocation = Me.UserFileName
+        Try
+            ' Only the first five entries are searched. If there is no match, index 0 is removed
+            ' and the new entry is appended at the end. With fewer than five entries and no match,
+            ' Item throws before anything is removed.
+            For i As Integer = 0 To 4
+                If RecentFiles.Item(i).MRU_FileLocation = anEntry.MRU_FileLocation Then
+                    toRemove = i
+                    Exit For
+                End If
+            Next
+            RecentFiles.Remove(RecentFiles(toRemove))
+            RecentFiles.Add(anEntry)
+        Catch ex As Exception
+            MsgBox("Fehler nach dem speichern beim Aktualisieren der zuletzt geöffneten Dateien!", MsgBoxStyle.Critical, "HOAI-Honorarrechner")
+        End Try
+    End Sub
+
+    Private Sub LogEntry(ByVal entry As String)
+        If Me.DebugProtokoll Then
+            Dim LogFile As String = Application.StartupPath & "\hoailib.log"
+            ' The header line is written only when the file is first created.
+            If Not System.IO.File.Exists(LogFile) Then
+                Dim Seltsam As System.IO.StreamWriter
+                Seltsam = System.IO.File.CreateText(LogFile)
+                Seltsam.WriteLine(CStr(Now) & ": Logfile hoailib.dll")
+                Seltsam.Flush()
+                Seltsam.Close()
+            End If
+            Dim Seltsam_O As System.IO.StreamWriter
+            Seltsam_O = System.IO.File.AppendText(LogFile)
+            Seltsam_O.WriteLine(CStr(Now) & ": " & entry)
+            Seltsam_O.Flush()
+            Seltsam_O.Close()
+        End If
+    End Sub
+
+
+End Class
+
+
+Public Class RecentFile
+    Private mMRU_FileLocation As String
+    Public Property MRU_FileLocation() As String
+        Get
+            Return mMRU_FileLocation
+        End Get
+        Set(ByVal value As String)
+            mMRU_FileLocation = value
+        End Set
+    End Property
+End Class

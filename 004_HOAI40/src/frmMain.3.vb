@@ -1,0 +1,223 @@
+Imports HoaiLib
+
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+#Region "Hauptmenü"
+    Private Sub mnuORtsb_New()
+        ' Prüfen ob aktuelle Datei gespeichert werden soll
+        If MyHonorarberechnung.DataChanged Then
+        ' The style flags are added into one value: exclamation icon, Yes/No/Cancel buttons,
+        ' application-modal.
+        Select Case MsgBox("Möchten Sie die Änderungen speichern?", _
+               CType(CInt(MsgBoxStyle.Exclamation + _
+                          MsgBoxStyle.YesNoCancel + MsgBoxStyle.ApplicationModal), MsgBoxStyle), _
+                          "HOAI-Honorarrechner")
+            Case MsgBoxResult.Yes     'Speichern
+                MyHonorarberechnung.SaveToFile(False)
+            Case MsgBoxResult.No    'Nicht Speichern
+                ' Nichts machen sondern weitergehen
+            Case MsgBoxResult.Cancel  'Vorgang abbrechen
+                ' Cancel leaves the current calculation and its tables untouched.
+                Exit Sub
+        End Select
+        End If
+
+        ' Alle Honorartafeln löschen, neue Datenstruktur anlegen und Tafelwerte laden
+        MyHonorarberechnung.Honorartafeln.Clear()
+        ' Any edition other than 2013 or 2009 gets the 2002 tables.
+        Select Case My.Settings.HOAIAusgabe
+            Case eHOAIAusgabe.HOAI2013
+                MyHonorarberechnung.Load_2013()
+            Case eHOAIAusgabe.HOAI2009
+                MyHonorarberechnung.Load_2009()
+            Case Else
+                MyHonorarberechnung.Load_2002()
+        End Select
+        ' Tafelliste für Benutzeransicht füllen
+        Dim myHonTafel As Honorartafel
+        ' Cleared first so the list shows only the tables just loaded, in their order.
+        cbxParargraph.Items.Clear()
+        For Each myHonTafel In MyHonorarberechnung.Honorartafeln
+            cbxParargraph.Items.Add(myHonTafel.Paragraph)
+        Next
+        ' Einstellungen laden
+        LoadSettings(False)
+
+        ' Standarddaten schreiben
+        MyHonorarberechnung.AusgabeGewaehlt = My.Settings.HOAIAusgabe
+        MyHonorarberechnung.TafelCurrent = My.Settings.HOAITafel
+        MyHonorarberechnung.UserFileName = ""
+
+        'Honorarberechnung bereinigen
+        With MyHonorartafel
+            .Zone = 0
+            .HonorarsatzIndex = 0
+            .Honorarsatz = 0
+            ' Item(0) needs at least one row for that edition; editions without an input value
+            ' keep the previous one.
+            Select Case .AusgabeGewaehlt
+                Case eHOAIAusgabe.HOAI2013
+                    .Eingangsangabe = .Honorarzeilen2013.Item(0).Spalte0 'Standarwert
+                Case eHOAIAusgabe.HOAI2009
+                    .Eingangsangabe = .Honorarzeilen2009.Item(0).Spalte0 'Standarwert
+                Case eHOAIAusgabe.HOAI2002
+                    .Eingangsangabe = .Honorarzeilen2002.Item(0).Spalte0 'Standarwert
+                Case eHOAIAusgabe.HOAI1996
+                    .Eingangsangabe = .Honorarzeilen1996.Item(0).Spalte0 'Standarwert
+                Case eHOAIAusgabe.HOAI1991
+                    .Eingangsangabe = .Honorarzeilen1991.Item(0).Spalte0 'Standarwert
+                Case eHOAIAusgabe.StaBauV
+                    ' Keine Eingangsangabe
+                Case eHOAIAusgabe.RBBau
+                    ' Keine Eingangsangabe
+                Case eHOAIAusgabe.Modernisierungsrichtlinie
+                    ' Keine Eingangsangabe
+                Case eHOAIAusgabe.KeineAngabe
+                    ' Keine Eingangsangabe
+            End Select
+            .LeistungsbildSub = False
+            Dim myLP As Leistungsphase
+            For Each myLP In .Leistungsphasen
+                ' Every phase starts at its full rating.
+                myLP.Bewertung = myLP.BewertungMax
+            Next
+        End With
+        ' Conversion and repetition settings are reset in every table, not only the working one.
+        Dim myTafel As Honorartafel
+        For Each myTafel In MyHonorarberechnung.Honorartafeln
+            With myTafel
+                .Umbau = False
+                .UmbauUser = 0
+                .Wiederholungen = False
+                .WiederholungUser = 0
+            End With
+        Next
+        MyHonorarberechnung.BesondereLeistungen = 0
+        MyHonorarberechnung.BesondereLeistungenNebenkostenwirksam = False
+        ' Reset last so the fresh calculation does not trigger the save prompt.
+        MyHonorarberechnung.DataChanged = False
+
+        ' Neu zeichnen
+        MyRechnerForm.ReDraw(False)
+    End Sub
+
+    Private Sub mnuORtsb_Open(Optional ZuletztGeoeffneteDatei As Boolean = False, Optional MyFile As String = "")
+        ' Prüfen ob aktuelle Datei gespeichert werden soll
+        If MyHonorarberechnung.DataChanged Then
+        Select Case MsgBox("Möchten Sie Ihre Änderungen speichern?", _
+               CType(CInt(MsgBoxStyle.Exclamation + _
+                          MsgBoxStyle.YesNoCancel + MsgBoxStyle.ApplicationModal), MsgBoxStyle), _
+                          "HOAI-Honorarrechner")
+            ' Cancel returns before anything is loaded, so the open calculation stays as it was.
+            Case MsgBoxResult.Cancel  'Vorgang abbrechen
+                Exit Sub
+            Case MsgBoxResult.Yes     'Speichern
+                MyHonorarberechnung.SaveToFile(False)
+            Case MsgBoxResult.No    'Nicht Speichern
+                ' Only the No branch clears the name; after Yes the saved file's name is still set
+                ' when LoadFromFile runs.
+                MyHonorarberechnung.UserFileName = ""
+        End Select
+        End If
+
+        ' Datei(inkl. Pfad) setzen, sofern zuletzt geöffnete Datei geladen werden soll
+        If ZuletztGeoeffneteDatei = True Then MyHonorarberechnung.UserFileName = MyFile
+
+        ' Datei laden
+        With MyHonorarberechnung
+            ' The flag stays True through the table switch and the redraw and is cleared only
+            ' afterwards.
+            .LoadingInProgress = True
+            .LoadFromFile(ZuletztGeoeffneteDatei)
+
+            ' The loaded file may select another table, so the working table is taken again from
+            ' TafelCurrent.
+            MyHonorartafel = .Honorartafeln.Item(MyHonorarberechnung.TafelCurrent)
+            MyRechnerForm.ReDraw(True)
+            .LoadingInProgress = False
+        End With
+
+    End Sub
+
+    Private Sub mnuORtsb_Save()
+        ' Alle Zuweisungen in Daten übertragen und Datei auf Festplatte speichern
+        Me.SuspendLayout()
+        MyHonorarberechnung.SaveToFile(False)
+        Me.ResumeLayout()
+        MyRechnerForm.ReDraw(False)
+    End Sub
+
+    Private Sub mnuORtsb_Projekteigenschaften()
+        ' Modal, so the redraw shows the properties after the dialog closes.
+        frmProjekteigenschafte.ShowDialog()
+        MyRechnerForm.ReDraw(False)
+    End Sub
+
+    Private Sub mnuORtsb_ExportToWord()
+        Try
+            MyHonorarberechnung.ExportToWord()
+        Catch ex As Exception
+            MsgBox("Fehler beim Aufruf des Exports: " & ex.Message)
+        End Try
+    End Sub
+
+    Private Sub mnuORtsb_ExportToExcel()
+        Try
+            MyHonorarberechnung.ExportToExcel()
+        Catch ex As Exception
+            MsgBox("Fehler beim Aufruf des Exports: " & ex.Message)
+        End Try
+    End Sub
+
+    Private Sub mnuORtsb_Barometer()
+        ' Verborgenen Bereich öffnen
+        Dim openANDclose As Boolean = True
+        ' openANDclose is always True, so this Select toggles the panel: collapsed shows the
+        ' gauge, expanded hides it.
+        Select Case SplitContainer1.Panel2Collapsed
+            Case False  ' Ausblenden
+                MyRechnerForm.BarometerHide()
+            Case openANDclose   ' Einblenden
+                MyRechnerForm.BarometerShow()
+        End Select
+    End Sub
+
+    Private Sub mnuORtsb_Drucken()
+        MyHonorarberechnung.BerechnungDrucken()
+    End Sub
+
+    Private Sub mnuORtsb_WebUpdate()
+        ' Form initialisieren, und modal anzeigen
+        Try
+            ' Created inside Try so a failure while constructing the form is also reported.
+            Dim myHoaiWReq As New hoaiwreq.frmWebUpdate
+            myHoaiWReq.ShowDialog()
+        Catch ex As Exception
+            MsgBox("Fehler bei der Initialisierung des WebUpdates")
+        End Try
+    End Sub
+
+    Private Sub mnuORtsb_Nachkommastellen_enhance()
+        Try
+            ' NKvH stays between 0 and 2; a click at the limit changes nothing but still redraws.
+            If MyHonorarberechnung.NKvH < 2 Then MyHonorarberechnung.NKvH += 1
+        Catch ex As Exception
+            MsgBox("Fehler beim Hinzufügen einer Nachkommastelle in den v.H.-Sätzen")
+        End Try
+        MyRechnerForm.ReDraw(False)
+    End Sub
+
+    Private Sub mnuORtsb_Nachkommastellen_reduce()
+        Try
+            ' Never goes below 0 decimal places; the redraw runs even when the value is unchanged.
+            If MyHonorarberechnung.NKvH > 0 Then MyHonorarberechnung.NKvH -= 1
+        Catch ex As Exception
+            MsgBox("Fehler beim Entfernen einer Nachkommastelle in den v.H.-Sätzen")
+        End Try
+        MyRechnerForm.ReDraw(False)
+    End Sub
+
+#End Region
+
+End Class
