@@ -10,6 +10,7 @@ Public Class frmFortschreibungen
     ''' </summary>
     Public Sub New(ByVal xAllowAHO As Boolean, _
                    ByVal xFortschreibungGewaehlt As Int16, _
+                   ByVal xAHOisIorH As Boolean, _
                    ByVal xAHO As Boolean, _
                    ByVal xRifT As Boolean, _
                    ByVal xHIV As Boolean, _
@@ -42,8 +43,9 @@ Public Class frmFortschreibungen
         ' This block sets the final AHO warning state: the icons show only when xAllowAHO, xAHO
         ' and xAHOUeberschritten are all true. Without xAHO the options stay visible but disabled.
         If xAHO = True Then
-            optAHOi.Enabled = True
-            optAHOh.Enabled = True
+            ' xAHOisIorH: True offers the inhomogeneous AHO table, False the homogeneous one.
+            optAHOi.Enabled = xAHOisIorH
+            optAHOh.Enabled = Not xAHOisIorH
             If xAllowAHO = True Then
                 Select Case xAHOUeberschritten
                     Case True

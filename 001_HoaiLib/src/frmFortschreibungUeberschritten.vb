@@ -1,0 +1,12 @@
+''' <summary>
+''' Tells that the input also lies beyond the continuation tables shown with a warning sign in
+''' frmFortschreibungen.
+''' </summary>
+Public Class frmFortschreibungUeberschritten
+
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+        Me.DialogResult = Windows.Forms.DialogResult.OK
+        Me.Close()
+    End Sub
+
+End Class
