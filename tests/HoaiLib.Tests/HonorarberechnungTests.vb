@@ -1,11 +1,135 @@
+''' <summary>
+''' Drives HoaiLib as the main window does: New Honorarberechnung(edition), AusgabeGewaehlt,
+''' TafelCurrent, then the table's Zone, HonorarsatzIndex and Eingangsangabe.
+''' </summary>
 Public Class HonorarberechnungTests
 
-    <Fact>
-    Public Sub Probe()
+    ' 2013, § 35 Gebäude und Innenräume (rows 25.000 and 35.000 of Anlage 10).
+    Private Function Gebaeude2013(ByVal Eingabe As Double, ByVal Satz As bewertung) As Honorarberechnung
         Dim b As New Honorarberechnung(8)
-        Assert.Equal(20, b.Honorartafeln.Count)
-        Dim f As New frmFortschreibungUeberschritten
-        Assert.NotNull(f.BackgroundImage Is Nothing)
+        b.AusgabeGewaehlt = HOAIBroschuere.HOAI_2013
+        b.ShowMessages = False
+        b.TafelCurrent = Hoai2013_und_2021.Tafel_H
+        With b.Honorartafeln(b.TafelCurrent)
+            .Zone = 0
+            .HonorarsatzIndex = Satz
+            .Eingangsangabe = Eingabe
+        End With
+        Return b
+    End Function
+
+    <Fact>
+    Public Sub Grundhonorar2013_AufUndZwischenTafelzeilen()
+        Dim aufZeile = Gebaeude2013(25000, bewertung.Mindestsatz).Honorartafeln(Hoai2013_und_2021.Tafel_H)
+        Assert.Equal("§ 35", aufZeile.Paragraph)
+        Assert.Equal(3120, aufZeile.Grundhonorar, 6)
+        aufZeile.HonorarsatzIndex = bewertung.Hoechstsatz
+        Assert.Equal(3657, aufZeile.Grundhonorar, 6)
+
+        ' 30.000 lies half way between the rows: minimum (3.120 + 4.217) / 2, maximum
+        ' (3.657 + 4.942) / 2, Mittelsatz half way between those.
+        Dim zwischen = Gebaeude2013(30000, bewertung.Mittelsatz).Honorartafeln(Hoai2013_und_2021.Tafel_H)
+        Assert.Equal(3668.5, zwischen.HonorarMindestsatz, 6)
+        Assert.Equal(4299.5, zwischen.HonorarHoechstsatz, 6)
+        Assert.Equal(3984, zwischen.Grundhonorar, 6)
     End Sub
+
+    <Fact>
+    Public Sub BewertungNebenkostenUndMehrwertsteuer_ErgebenBruttohonorar()
+        Dim b = Gebaeude2013(25000, bewertung.Mindestsatz)
+        Dim t = b.Honorartafeln(b.TafelCurrent)
+        t.Leistungsphasen(0).Bewertung = 0           ' LPH 1 (2 v.H.) not commissioned
+        Assert.Equal(98, t.Gesamtbewertung, 6)
+        Assert.Equal(3057.6, t.GrundhonorarBewertet, 6)
+        t.Umbau = True
+        t.UmbauUser = 0.2
+        Assert.Equal(3057.6 * 1.2, t.GrundhonorarGemindert, 6)
+
+        b.BesondereLeistungen = 1000
+        b.Nebenkostensatz = 0.05
+        b.Mehrwertsteuersatz = 0.19
+        Dim gemindert As Double = 3057.6 * 1.2
+        Assert.Equal(gemindert * 0.05, b.Nebenkosten, 6)
+        b.BesondereLeistungenNebenkostenwirksam = True
+        Assert.Equal((gemindert + 1000) * 0.05, b.Nebenkosten, 6)
+        Assert.Equal((gemindert + 1000) * 1.05, b.Nettohonorar, 6)
+        Assert.Equal((gemindert + 1000) * 1.05 * 1.19, b.Bruttohonorar, 6)
+    End Sub
+
+    <Fact>
+    Public Sub JedeAusgabe_LaedtIhreTafeln()
+        Assert.Equal(20, New Honorarberechnung(9).Honorartafeln.Count)
+        Assert.Equal(20, New Honorarberechnung(8).Honorartafeln.Count)
+        Assert.Equal(18, New Honorarberechnung(7).Honorartafeln.Count)
+        Assert.Equal(19, New Honorarberechnung(6).Honorartafeln.Count)
+    End Sub
+
+    <Fact>
+    Public Sub SpeichernUndLaden_StelltDieBerechnungWiederHer()
+        Dim datei As String = Path.Combine(Path.GetTempPath(), "hoai-test-" & Guid.NewGuid.ToString("N") & ".hbr")
+        Dim b = Gebaeude2013(30000, bewertung.Mittelsatz)
+        b.Honorartafeln(b.TafelCurrent).Zone = 2
+        b.Honorartafeln(b.TafelCurrent).Leistungsphasen(8).Bewertung = 1
+        b.Nebenkostensatz = 0.05
+        b.Mehrwertsteuersatz = 0.19
+        b.Projektnummer = "P-17"
+        b.Projektbezeichnung = "Kita Nord"
+        b.UserFileName = datei
+        b.SaveToFile(False)
+        Assert.False(b.DataChanged)
+        Assert.Equal(datei, b.RecentFiles(4).MRU_FileLocation)
+
+        Dim geladen As New Honorarberechnung(8)
+        geladen.UserFileName = datei
+        geladen.LoadFromFile(True)
+        File.Delete(datei)
+
+        Assert.Equal(CShort(Hoai2013_und_2021.Tafel_H), geladen.TafelCurrent)
+        Assert.Equal(CShort(HOAIBroschuere.HOAI_2013), geladen.AusgabeGewaehlt)
+        With geladen.Honorartafeln(geladen.TafelCurrent)
+            Assert.Equal(2S, .Zone)
+            Assert.Equal(CShort(bewertung.Mittelsatz), .HonorarsatzIndex)
+            Assert.Equal(30000, .Eingangsangabe)
+            Assert.Equal(1, .Leistungsphasen(8).Bewertung)
+        End With
+        Assert.Equal("P-17", geladen.Projektnummer)
+        Assert.Equal("Kita Nord", geladen.Projektbezeichnung)
+        Assert.Equal(b.Bruttohonorar, geladen.Bruttohonorar, 6)
+        Assert.Equal(geladen.Nettohonorar, geladen.BarometerStartWert)
+    End Sub
+
+    <Fact>
+    Public Sub ExcelExport_SchreibtDasBlattMitFormeln()
+        Dim b = Gebaeude2013(25000, bewertung.Mindestsatz)
+        b.Nebenkostensatz = 0.05
+        b.Mehrwertsteuersatz = 0.19
+        b.ExportProjektangaben = True
+        b.Projektbezeichnung = "Kita Nord"
+        b.Zellbezug = True
+        Dim blatt As String = Exportiere(b)
+        Assert.Contains("A1" & vbTab & "Projekt: Kita Nord", blatt)
+        Assert.Contains("A3" & vbTab & "Honorarermittlung nach HOAI (2013)", blatt)
+        Assert.Contains("H10" & vbTab & "3120" & vbTab, blatt)
+        Assert.Contains(vbTab & "=SUM(H", blatt)
+
+        b.Zellbezug = False
+        blatt = Exportiere(b)
+        Assert.DoesNotContain(vbTab & "=", blatt)
+        Assert.Contains(vbTab & (3120 * 1.05 * 1.19).ToString() & vbTab, blatt)
+    End Sub
+
+    ' Runs ExportToExcel and reads the sheet the Excel stand-in writes when Excel is made visible.
+    Private Function Exportiere(ByVal b As Honorarberechnung) As String
+        Dim ausgabe As New StringWriter
+        Dim alt = Console.Out
+        Console.SetOut(ausgabe)
+        Try
+            b.ExportToExcel()
+        Finally
+            Console.SetOut(alt)
+        End Try
+        Dim datei As String = ausgabe.ToString.Split({"Excel-Stand-in: "}, StringSplitOptions.None)(1).Trim
+        Return File.ReadAllText(datei)
+    End Function
 
 End Class
