@@ -718,6 +718,113 @@ Partial Public Class Honorarberechnung
     End Sub
 #End Region
 
+#Region "ExportToWord"
+    ''' <summary>
+    ''' Writes the current calculation, as ExportToExcel and the printout hold it, into a new Word
+    ''' document and shows Word. Project line, date and calculation steps follow the export options.
+    ''' </summary>
+    Public Sub ExportToWord()
+        Try
+            Dim strFormatNumber As String
+            Select Case NKvH
+                Case 0 : strFormatNumber = "#,##0"
+                Case 2 : strFormatNumber = "#,##0.00"
+                Case Else : strFormatNumber = "#,##0.0"
+            End Select
+            Dim t As Honorartafel = Honorartafeln(TafelCurrent)
+            Dim sEinheit As String = t.Waehrung
+            Dim text As New System.Text.StringBuilder
+            Dim Zeile = Sub(Bezeichnung As String, Wert As String) text.AppendLine(Bezeichnung & vbTab & Wert)
+
+            If ExportProjektangaben = True Then
+                text.AppendLine("Projekt: " & If(Projektnummer = "", "", Projektnummer & " / ") & Projektbezeichnung)
+                text.AppendLine()
+            End If
+            Dim sAusgabe As String = ""
+            Select Case AusgabeGewaehlt
+                Case 9 : sAusgabe = "(2021)"
+                Case 8 : sAusgabe = "(2013)"
+                Case 7 : sAusgabe = "(2009)"
+                Case 6 : sAusgabe = "(2002)"
+                Case 5 : sAusgabe = "(1996)"
+                Case 4 : sAusgabe = "(1991)"
+            End Select
+            text.AppendLine("Honorarermittlung nach HOAI " & sAusgabe)
+            If t.FortschreibungGewaehlt > 0 Or t.HOAIUnterschritten = True Then text.AppendLine(t.Fortschreibungsbezeichnung)
+            text.AppendLine("Honorartafel: " & t.Paragraph & " " & t.Leistungsbild)
+            text.AppendLine()
+            text.AppendLine("Grundhonorar")
+            Zeile("Honorarzone:", t.Zonen(t.Zone).Zone)
+            Select Case t.HonorarsatzIndex
+                Case 0 : sAusgabe = If(AusgabeGewaehlt = 9, "Basishonorarsatz", "Mindestsatz")
+                Case 1 : sAusgabe = "Viertelsatz"
+                Case 2 : sAusgabe = "Drittelsatz"
+                Case 3 : sAusgabe = "Mittelsatz"
+                Case 4 : sAusgabe = "Zweidrittelsatz"
+                Case 5 : sAusgabe = "Dreiviertelsatz"
+                Case 6 : sAusgabe = If(AusgabeGewaehlt = 9, "oberer Honorarsatz", "Höchstsatz")
+                Case 7 : sAusgabe = Format(t.Honorarsatz, "#,##0.00%")
+            End Select
+            Zeile("Honorarsatz:", sAusgabe)
+            Zeile(t.Eingangswert & ":", Format(t.Eingangsangabe, "#,##0.00") & t.Eingangseinheit)
+            Zeile(If(ExportRechenwegToWord, "Grundhonorar*:", "Grundhonorar:"), Format(t.Grundhonorar, "#,##0.00") & sEinheit)
+            text.AppendLine()
+            text.AppendLine("Leistungsphasen")
+            For i As Integer = 0 To t.Leistungsphasen.Count - 1
+                With t.Leistungsphasen(i)
+                    Zeile((i + 1) & " " & .Bezeichnung, Format(.Bewertung, strFormatNumber) & " v.H. von " & Format(.BewertungMax, strFormatNumber) & " v.H." & vbTab & _
+                          Format(.Bewertung / 100 * t.Grundhonorar, "#,##0.00") & sEinheit)
+                End With
+            Next
+            Zeile("Bewertung:", Format(t.Gesamtbewertung, strFormatNumber) & " v.H." & vbTab & Format(t.GrundhonorarBewertet, "#,##0.00") & sEinheit)
+            text.AppendLine()
+            text.AppendLine("Abminderungen und Erhöhungen")
+            Zeile("Umbauzuschlag:", Format(t.UmbauUser, "#,##0.00%") & vbTab & Format(t.UmbauHonorar, "#,##0.00") & sEinheit)
+            Zeile(If(AusgabeGewaehlt = 8 Or AusgabeGewaehlt = 9, "Wiederholungen (Lph. 1-6):", "Wiederholungen (Lph. 1-7):"), _
+                  Format(t.WiederholungUser, "#,##0.00%") & vbTab & Format(t.WiederholungHonorar, "#,##0.00") & sEinheit)
+            text.AppendLine()
+            text.AppendLine("Sonstiges")
+            Zeile("Besondere Leistungen:", Format(BesondereLeistungen, "#,##0.00") & sEinheit)
+            Zeile("Zwischensumme:", Format(Zwischensumme, "#,##0.00") & sEinheit)
+            If NKaufNachweis = True Then
+                Zeile("Nebenkosten:", "auf Nachweis")
+            Else
+                Zeile("Nebenkosten:", Format(Nebenkostensatz, "#,##0.00%") & vbTab & Format(Nebenkosten, "#,##0.00") & sEinheit)
+            End If
+            text.AppendLine()
+            text.AppendLine("Gesamthonorar")
+            Zeile("Nettohonorar:", Format(Nettohonorar, "#,##0.00") & sEinheit)
+            Zeile("Mehrwertsteuer:", Format(Mehrwertsteuersatz, "#,##0.00%") & vbTab & Format(Mehrwertsteuer, "#,##0.00") & sEinheit)
+            Zeile("Bruttohonorar:", Format(Bruttohonorar, "#,##0.00") & sEinheit)
+            If ExportDate = True Then
+                text.AppendLine()
+                text.AppendLine("Datum: " & Date.Today)
+            End If
+            If ExportRechenwegToWord = True Then
+                Dim TafelBis As String = Format(t.ObererTafelwert(t.Zone), "#,##0.00")
+                Dim TafelBis1 As String = Format(t.ObererTafelwert(CShort(t.Zone + 1)), "#,##0.00")
+                Dim Eingang As String = Format(t.Eingangsangabe, "#,##0.00")
+                Dim EingangBis As String = Format(t.ObererEingangswert, "#,##0.00")
+                Dim Bruch As String = " / (" & Format(t.UntererEingangswert, "#,##0.00") & " - " & EingangBis & ") * (" & Eingang & " - " & EingangBis & ") + "
+                text.AppendLine("___________________________________________________")
+                text.AppendLine("*) Berechnung des Grundhonorars:")
+                text.AppendLine("Mindestsatz = (" & Format(t(t.Zone), "#,##0.00") & " - " & TafelBis & ")" & Bruch & TafelBis & " = " & Format(t.HonorarMindestsatz, "#,##0.00") & sEinheit)
+                text.AppendLine("Höchstsatz = (" & Format(t(CShort(t.Zone + 1)), "#,##0.00") & " - " & TafelBis1 & ")" & Bruch & TafelBis1 & " = " & Format(t.HonorarHoechstsatz, "#,##0.00") & sEinheit)
+                text.AppendLine("Grundhonorar = (" & Format(t.HonorarHoechstsatz, "#,##0.00") & " - " & Format(t.HonorarMindestsatz, "#,##0.00") & ") * " & _
+                                Format(t.Honorarsatz, "#,##0.00") & " + " & Format(t.HonorarMindestsatz, "#,##0.00") & " = " & Format(t.Grundhonorar, "#,##0.00") & sEinheit)
+            End If
+
+            Dim newWordApp As New Word.Application
+            Dim myDocument As Word.Document = newWordApp.Documents.Add()
+            myDocument.Content.Text = text.ToString
+            newWordApp.Visible = True
+            newWordApp = Nothing
+        Catch ex As Exception
+            MsgBox("Fehler beim erstellen eines Word-Dokuments: " & ex.Message)
+        End Try
+    End Sub
+#End Region
+
 #End Region
 
 End Class

@@ -47,6 +47,7 @@ Partial Public Class frmMain
         ' Standarddaten schreiben
         MyHonorarberechnung.AusgabeGewaehlt = My.Settings.HOAIAusgabe
         MyHonorarberechnung.TafelCurrent = My.Settings.HOAITafel
+        MyHonorartafel = MyHonorarberechnung.Honorartafeln(MyHonorarberechnung.TafelCurrent)
         MyHonorarberechnung.UserFileName = ""
 
         'Honorarberechnung bereinigen
@@ -218,6 +219,82 @@ Partial Public Class frmMain
         MyRechnerForm.ReDraw(False)
     End Sub
 
+#End Region
+
+#Region "Programmstart und -ende"
+    Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        MyRechnerForm.DarstellungsFaktor = Me.CreateGraphics.DpiX / 96
+        dgvLeistungsphasen.Rows.Add(9)
+        HelpProvider1.HelpNamespace = System.IO.Path.Combine(Application.StartupPath, "hoai50.chm")
+        HelpProvider2.HelpNamespace = System.IO.Path.Combine(Application.StartupPath, "hoai2013.chm")
+        HelpProvider3.HelpNamespace = System.IO.Path.Combine(Application.StartupPath, "hoai2009.chm")
+        HelpProvider4.HelpNamespace = System.IO.Path.Combine(Application.StartupPath, "hoai2002.chm")
+        LoadSettings(True)
+        ' Start with the edition and table of the settings, or with the file named on the command line.
+        MyHonorarberechnung.DataChanged = False
+        mnuORtsb_New()
+        If My.Application.CommandLineArgs.Count > 0 AndAlso LCase(IO.Path.GetExtension(My.Application.CommandLineArgs(0))) = ".hbr" Then
+            mnuORtsb_Open(True, My.Application.CommandLineArgs(0))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Copies the options into the calculation; Programmstart also sets the sections of the view.
+    ''' </summary>
+    Private Sub LoadSettings(ByVal Programmstart As Boolean)
+        With MyHonorarberechnung
+            .NKvH = My.Settings.NKvH
+            .NKaufNachweis = My.Settings.NKaufNachweis
+            .Nebenkostensatz = If(My.Settings.NKaufNachweis, 0, My.Settings.Nebenkostensatz)
+            .Mehrwertsteuersatz = My.Settings.Mehrwertsteuersatz
+            .EuroStattDM = My.Settings.EuroStattDM
+            .InterPolAufNull = My.Settings.InterPolAufNull
+            .PrintDate = My.Settings.PrintDate
+            .PrintProjektangaben = My.Settings.PrintProjektangaben
+            .PrintRechenweg = My.Settings.PrintRW
+            .ExportProjektangaben = My.Settings.ExportProjektangaben
+            .ExportDate = My.Settings.ExportDate
+            .ExportRechenwegToWord = My.Settings.ExportRWtoWord
+            .ExportRechenwegToExcel = My.Settings.ExportRWtoExcel
+            .Zellbezug = My.Settings.Zellbezug
+        End With
+        MyRechnerForm.ShowFrameSummery = My.Settings.ShowFrameSummery
+        If Programmstart Then
+            With MyRechnerForm.RechnerTeilformen
+                .Item(0).Eingeblendet = My.Settings.ShowFrmHonorartafel
+                .Item(1).Eingeblendet = My.Settings.ShowFrmGrundhonorar
+                .Item(2).Eingeblendet = My.Settings.ShowFrmLeistungsphasen
+                .Item(3).Eingeblendet = My.Settings.ShowFrmAbminderungen
+                .Item(4).Eingeblendet = My.Settings.ShowFrmSonstiges
+                .Item(5).Eingeblendet = My.Settings.ShowFrmGesamthonorar
+            End With
+        End If
+    End Sub
+
+    Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If MyHonorarberechnung.DataChanged Then
+            Select Case MsgBox("Möchten Sie die Änderungen speichern?", _
+                   CType(CInt(MsgBoxStyle.Exclamation + MsgBoxStyle.YesNoCancel + MsgBoxStyle.ApplicationModal), MsgBoxStyle), _
+                   "HOAI-Honorarrechner")
+                Case MsgBoxResult.Yes
+                    MyHonorarberechnung.SaveToFile(False)
+                    If MyHonorarberechnung.SaveToFileCanceld Then e.Cancel = True : Exit Sub
+                Case MsgBoxResult.Cancel
+                    e.Cancel = True
+                    Exit Sub
+            End Select
+        End If
+        If My.Settings.ShowCurrentFrames Then
+            With MyRechnerForm.RechnerTeilformen
+                My.Settings.ShowFrmHonorartafel = .Item(0).Eingeblendet
+                My.Settings.ShowFrmGrundhonorar = .Item(1).Eingeblendet
+                My.Settings.ShowFrmLeistungsphasen = .Item(2).Eingeblendet
+                My.Settings.ShowFrmAbminderungen = .Item(3).Eingeblendet
+                My.Settings.ShowFrmSonstiges = .Item(4).Eingeblendet
+                My.Settings.ShowFrmGesamthonorar = .Item(5).Eingeblendet
+            End With
+        End If
+    End Sub
 #End Region
 
 End Class
