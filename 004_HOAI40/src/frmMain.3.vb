@@ -96,11 +96,12 @@ Partial Public Class frmMain
         Next
         MyHonorarberechnung.BesondereLeistungen = 0
         MyHonorarberechnung.BesondereLeistungenNebenkostenwirksam = False
-        ' Reset last so the fresh calculation does not trigger the save prompt.
-        MyHonorarberechnung.DataChanged = False
 
         ' Neu zeichnen
         MyRechnerForm.ReDraw(False)
+        ' Reset last, after the redraw has selected the table again, so the fresh calculation does
+        ' not trigger the save prompt.
+        MyHonorarberechnung.DataChanged = False
     End Sub
 
     Private Sub mnuORtsb_Open(Optional ZuletztGeoeffneteDatei As Boolean = False, Optional MyFile As String = "")

@@ -4,7 +4,7 @@ Public Class frmTrialversion
     MyBase.OnLoad(e)
     ' MyBase.OnLoad raises Load, so the handler below fills the code fields before enableOK
     ' evaluates them.
-    If Not Standard.IsAdmin() Then AddShield(OK_Button)
+    If Not Standard.IsAdmin() AndAlso Environment.OSVersion.Platform = PlatformID.Win32NT Then AddShield(OK_Button)
     enableOK()
   End Sub
 
