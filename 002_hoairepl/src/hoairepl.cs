@@ -85,7 +85,7 @@ namespace hoairepl
             {
                 try
                 {
-                    while (IsAppRunning("hoai50.exe") == true)
+                    if (IsAppRunning("hoai50.exe") == false)
                     {
                         try
                         {
