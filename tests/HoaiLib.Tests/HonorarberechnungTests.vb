@@ -118,17 +118,50 @@ Public Class HonorarberechnungTests
         Assert.Contains(vbTab & (3120 * 1.05 * 1.19).ToString() & vbTab, blatt)
     End Sub
 
+    <Fact>
+    Public Sub WordExport_SchreibtDieBerechnungMitProjektDatumUndRechenweg()
+        Dim b = Gebaeude2013(30000, bewertung.Mittelsatz)
+        b.Nebenkostensatz = 0.05
+        b.Mehrwertsteuersatz = 0.19
+        b.ExportProjektangaben = True
+        b.Projektnummer = "P-17"
+        b.Projektbezeichnung = "Kita Nord"
+        b.ExportDate = True
+        b.ExportRechenwegToWord = True
+        Dim text As String = Exportiere(b, AddressOf b.ExportToWord, "Word-Stand-in: ")
+        Assert.StartsWith("Projekt: P-17 / Kita Nord", text)
+        Assert.Contains("Honorartafel: § 35 Gebäude und Innenräume", text)
+        Assert.Contains("Grundhonorar*:" & vbTab & "3.984,00 €", text)
+        Assert.Contains("Nettohonorar:" & vbTab & Format(3984 * 1.05, "#,##0.00") & " €", text)
+        Assert.Contains("Bruttohonorar:" & vbTab & Format(3984 * 1.05 * 1.19, "#,##0.00") & " €", text)
+        Assert.Contains("Datum: " & Date.Today, text)
+        Assert.Contains("Grundhonorar = (4.299,50 - 3.668,50) * 0,50 + 3.668,50 = 3.984,00 €", text)
+
+        b.ExportProjektangaben = False
+        b.ExportDate = False
+        b.ExportRechenwegToWord = False
+        text = Exportiere(b, AddressOf b.ExportToWord, "Word-Stand-in: ")
+        Assert.StartsWith("Honorarermittlung nach HOAI (2013)", text)
+        Assert.DoesNotContain("Datum:", text)
+        Assert.DoesNotContain("Berechnung des Grundhonorars", text)
+    End Sub
+
     ' Runs ExportToExcel and reads the sheet the Excel stand-in writes when Excel is made visible.
     Private Function Exportiere(ByVal b As Honorarberechnung) As String
+        Return Exportiere(b, AddressOf b.ExportToExcel, "Excel-Stand-in: ")
+    End Function
+
+    ' Runs an export and reads the file the stand-in writes when the application is made visible.
+    Private Function Exportiere(ByVal b As Honorarberechnung, ByVal Export As Action, ByVal Kennung As String) As String
         Dim ausgabe As New StringWriter
         Dim alt = Console.Out
         Console.SetOut(ausgabe)
         Try
-            b.ExportToExcel()
+            Export()
         Finally
             Console.SetOut(alt)
         End Try
-        Dim datei As String = ausgabe.ToString.Split({"Excel-Stand-in: "}, StringSplitOptions.None)(1).Trim
+        Dim datei As String = ausgabe.ToString.Split({Kennung}, StringSplitOptions.None)(1).Trim
         Return File.ReadAllText(datei)
     End Function
 
