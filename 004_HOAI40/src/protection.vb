@@ -51,7 +51,7 @@ Public Class protection
 
     Public ReadOnly Property TrialInfoTitel As String
         Get
-            Return Application.ProductName & " - nicht registriert"
+            Return "Nicht registrierte Version"
         End Get
     End Property
 
