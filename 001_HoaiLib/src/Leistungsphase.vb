@@ -30,9 +30,6 @@ Public Class Leistungsphase
             Return mBewertung
         End Get
         Set(ByVal value As Double)
-            If value > mBewertungMax And ShowMessages Then
-                MsgBox("Die Bewertung der Leistungsphase """ & mBezeichnung & """ übersteigt den Höchstwert von " & mBewertungMax & " v.H.", MsgBoxStyle.Exclamation, "HOAI-Honorarrechner")
-            End If
             mBewertung = value
             DataChanged = True
         End Set
