@@ -124,6 +124,21 @@ Public Class HauptfensterTests
     End Sub
 
     <Fact>
+    Public Sub Barometer_ZeigtDieAenderungBisZumZuruecksetzen()
+        Dim f = Hauptfenster
+        Ausfuehren(Sub()
+                       MyHonorarberechnung.DataChanged = False
+                       f.mnuNeu.PerformClick()
+                       f.cmdReset.PerformClick()
+                       Assert.Equal("0,00 €", f.txtBarometer.Text)
+                       f.cbxhonorarsatz.SelectedIndex = 6                  ' Höchstsatz: 85.269 instead of 70.439
+                       Assert.Equal(Format((85269 - 70439) * 1.05, "#,##0.00") & " €", f.txtBarometer.Text)
+                       f.cmdReset.PerformClick()
+                       Assert.Equal("0,00 €", f.txtBarometer.Text)
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Registrierung_LehntJedenSchluesselAb()
         Ausfuehren(Sub()
                        Using dialog As New frmTrialversion

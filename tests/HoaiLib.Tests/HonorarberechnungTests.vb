@@ -65,6 +65,33 @@ Public Class HonorarberechnungTests
     End Sub
 
     <Fact>
+    Public Sub Honorarentwicklung_SchrittPasstZurTafelJederAusgabe()
+        ' Zuschlag_01 picks the step by the table's position in its edition's load order.
+        Dim faelle = {(8S, Hoai2013_und_2021.Tafel_A, "§ 20", 0.1), (8S, Hoai2013_und_2021.Tafel_H, "§ 35", 100),
+                      (8S, Hoai2013_und_2021.Tafel_M, "§ 56", 10), (8S, Hoai2013_und_2021.Tafel_P1, "Anlage 1.4.8 (1)", 1),
+                      (7S, Hoai2009.Tafel_G, "§ 34", 100), (7S, Hoai2009.Tafel_V, "Anlage 1.5.8", 100),
+                      (6S, Hoai2004_und_2002.Tafel_B_Vorplanung, "§ 34", 1000), (6S, Hoai2004_und_2002.Tafel_O, "§ 99", 100)}
+        For Each fall In faelle
+            Dim b As New Honorarberechnung(fall.Item1)
+            b.AusgabeGewaehlt = fall.Item1
+            b.TafelCurrent = CShort(fall.Item2)
+            Assert.Equal(fall.Item3, b.Honorartafeln(b.TafelCurrent).Paragraph)
+            Assert.Equal(fall.Item4, b.Zuschlag_01)
+        Next
+
+        ' § 20 at 1.000 ha: 0,1 ha more raise the net fee by (78.957 - 70.439) / 250 * 0,1 * 1,05.
+        Dim fnp As New Honorarberechnung(8)
+        fnp.AusgabeGewaehlt = 8
+        fnp.Nebenkostensatz = 0.05
+        fnp.Honorartafeln(0).Eingangsangabe = 1000
+        Assert.Equal(Format((78957 - 70439) / 250 * 0.1 * 1.05, "#,##0.00") & " €", fnp.DifferenzHonorar_01)
+        Assert.Equal(1000, fnp.Honorartafeln(0).Eingangsangabe)
+        fnp.Honorartafeln(0).ShowMessages = False
+        fnp.Honorartafeln(0).Eingangsangabe = 15000
+        Assert.Equal("> HOAI", fnp.DifferenzHonorar_01)
+    End Sub
+
+    <Fact>
     Public Sub SpeichernUndLaden_StelltDieBerechnungWiederHer()
         Dim datei As String = Path.Combine(Path.GetTempPath(), "hoai-test-" & Guid.NewGuid.ToString("N") & ".hbr")
         Dim b = Gebaeude2013(30000, bewertung.Mittelsatz)
