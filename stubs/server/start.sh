@@ -27,10 +27,9 @@ cd "$ORDNER/files"
 echo "$VERSION" > version.txt
 echo "Update auf Version $VERSION: Honorartafeln und Programm aktualisiert." > message.txt
 BIN="$WURZEL/004_HOAI40/src/bin/Debug/net48"
-for n in hoai50.exe hoailib.dll hoaiwreq.dll Microsoft.Office.Interop.Excel.dll Microsoft.Office.Interop.Word.dll; do
+for n in hoai50.exe hoairepl.exe hoailib.dll hoaiwreq.dll Microsoft.Office.Interop.Excel.dll Microsoft.Office.Interop.Word.dll; do
   [ -f "$BIN/$n" ] && cp "$BIN/$n" "${n%?}_" || : > "${n%?}_"
 done
-[ -f "$WURZEL/002_hoairepl/src/bin/Debug/net48/hoairepl.exe" ] && cp "$WURZEL/002_hoairepl/src/bin/Debug/net48/hoairepl.exe" hoairepl.ex_ || : > hoairepl.ex_
 for n in hoai50.ch_ hoai2021.ch_ hoai2013.ch_ hoai2009.ch_ hoai2002.ch_ Microsoft.Vbe.Interop.dl_ office.dl_ hoaifile.ic_; do : > "$n"; done
 
 "$HIER/stop.sh" --keep-hosts >/dev/null 2>&1 || true
