@@ -13,6 +13,7 @@ Partial Public Class Honorarberechnung
     ''' the computed values are written.
     ''' </summary>
     Public Sub ExportToExcel()
+        Dim newXLSApp As Excel.Application = Nothing
         Try
             Dim strFormatNumber As String
             ' NKvH sets the decimals shown for phase ratings; any value outside 0-2 falls back to
@@ -26,7 +27,7 @@ Partial Public Class Honorarberechnung
 
             ' Each call starts a separate Excel instance through COM, so Excel must be installed
             ' on the machine.
-            Dim newXLSApp As Excel.Application = New Excel.Application
+            newXLSApp = New Excel.Application
             Dim myWorkBook = newXLSApp.Workbooks.Add
             Dim myWorkSheet As Excel.Worksheet = CType(myWorkBook.Worksheets(1), Excel.Worksheet)
             Dim sAusgabe As String = ""
@@ -714,6 +715,11 @@ Partial Public Class Honorarberechnung
             ' Every error, including a failure to start Excel, is only shown in a message box and
             ' not rethrown, so callers get no signal.
             MsgBox("Fehler beim erstellen eines Excel-Ducuments: " & ex.Message)
+            If newXLSApp IsNot Nothing Then
+                newXLSApp.DisplayAlerts = False
+                newXLSApp.Quit()
+                newXLSApp = Nothing
+            End If
         End Try
     End Sub
 #End Region

@@ -17,6 +17,7 @@ Namespace Microsoft.Office.Interop.Excel
 
     Public Class Application
         Public ReadOnly Property Workbooks As New Workbooks
+        Public Property DisplayAlerts As Boolean = True
         Private mVisible As Boolean
 
         Public ReadOnly Property Application As Application
@@ -46,6 +47,11 @@ Namespace Microsoft.Office.Interop.Excel
                 End If
             End Set
         End Property
+
+        ' Closes every workbook unsaved, as Excel does with DisplayAlerts off.
+        Public Sub Quit()
+            Workbooks.Liste.Clear()
+        End Sub
     End Class
 
     Public Class Workbooks
