@@ -153,6 +153,7 @@ Partial Public Class Honorarberechnung
                 If openfiledialog.ShowDialog() = DialogResult.OK Then
                     UserFileName = openfiledialog.FileName
                 Else
+                    ShowMessages = True
                     Exit Sub
                 End If
 
@@ -165,6 +166,7 @@ Partial Public Class Honorarberechnung
             MsgBox("Die Datei ist nicht vorhanden.", CType(MsgBoxStyle.Critical + vbOKOnly, MsgBoxStyle), "HOAI-Honorarrechner")
 
             UserFileName = ""
+            ShowMessages = True
             Exit Sub
         End If
 
@@ -178,7 +180,7 @@ Partial Public Class Honorarberechnung
 
         ' An Exit Sub inside the Try still runs the Finally, so the reader is closed on every
         ' early return.
-        Dim binReader As New BinaryReader(File.Open(UserFileName, FileMode.Open))
+        Dim binReader As New BinaryReader(File.Open(UserFileName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
         Try
             'Zu erst die Header-Daten einlesen
             Dim Versionsnummer As Double = binReader.ReadDouble()
@@ -191,6 +193,7 @@ Partial Public Class Honorarberechnung
                 UserFileName = ""
 
                 IO.File.Delete(ReadfilenameTemp)
+                ShowMessages = True
 
                 Exit Sub
             End If
@@ -206,6 +209,7 @@ Partial Public Class Honorarberechnung
                     UserFileName = ""
 
                     IO.File.Delete(ReadfilenameTemp)
+                    ShowMessages = True
 
                     Exit Sub
                 End If
@@ -408,6 +412,10 @@ Partial Public Class Honorarberechnung
 
         Catch ex As Exception
             MsgBox("Fehler beim öffnen einer Datei")
+            UserFileName = ""
+            IO.File.Delete(ReadfilenameTemp)
+            ShowMessages = True
+            Exit Sub
         Finally
             binReader.Close()
         End Try
