@@ -86,8 +86,8 @@ Partial Public Class Honorarberechnung
 
         FontBC = New System.Drawing.Font("Arial", 9, System.Drawing.FontStyle.Bold)
         FontSC = New System.Drawing.Font("Arial", 9, System.Drawing.FontStyle.Regular)
-        FontSN = New System.Drawing.Font("Arial", 7, System.Drawing.FontStyle.Italic)
-        FontSSI = New System.Drawing.Font("Arial", 7, System.Drawing.FontStyle.Regular)
+        FontSN = New System.Drawing.Font("Arial", 7, System.Drawing.FontStyle.Regular)
+        FontSSI = New System.Drawing.Font("Arial", 7, System.Drawing.FontStyle.Italic)
 
 #End Region  ' Locale Properties
 
@@ -513,6 +513,12 @@ Partial Public Class Honorarberechnung
                 MsgBox("Fehler bei der Druckausgabe")
             End Try
         End Using
+
+        FontTitelLarge.Dispose()
+        FontBC.Dispose()
+        FontSC.Dispose()
+        FontSN.Dispose()
+        FontSSI.Dispose()
 
     End Sub
 
