@@ -874,7 +874,7 @@ Public Class Honorartafel
 
     ''' <summary>
     ''' Input as used for the table lookup. For 1991 and 1996 with Euro display, and Tafelindex
-    ''' below 3 or above 9, the Euro input is turned into DM with the fixed rate of 1.95583.
+    ''' below 4 or above 10, the Euro input is turned into DM with the fixed rate of 1.95583.
     ''' Example: 50000 Euro become 97791.50 DM. All other cases return the stored input unchanged.
     ''' </summary>
     Private ReadOnly Property EingangsAngabeWaehrung() As Double
@@ -889,7 +889,7 @@ Public Class Honorartafel
                         Case keine
                             ' These are the same table indices that AusgabeGewaehlt converts when
                             ' it sets the start value. Other indices take the input as it is.
-                            If Me.Tafelindex < 3 Or Me.Tafelindex > 9 Then
+                            If Me.Tafelindex < 4 Or Me.Tafelindex > 10 Then
                                 Return Me.Eingangsangabe * 1.95583
                             Else
                                 Return Me.Eingangsangabe
@@ -1438,7 +1438,7 @@ Public Class Honorartafel
             If value < 6 Then
                 'HOAi 1991/1996
                 If EuroStattDM = True Then
-                    If Me.Tafelindex < 3 Or Me.Tafelindex > 9 Then
+                    If Me.Tafelindex < 4 Or Me.Tafelindex > 10 Then
                         Me.Eingangsangabe = Me.Eingangsangabe / 1.95583
                     End If
                 End If
@@ -1908,6 +1908,7 @@ Public Class Honorartafel
                         If FrmFortschreibungen.optAHOh.Checked = True Then Me.FortschreibungGewaehlt = 4
                         If FrmFortschreibungen.optHIVKom.Checked = True Then Me.FortschreibungGewaehlt = 5
                 End Select
+                FrmFortschreibungen.Dispose()
             End If
             DataChanged = True
         End Set

@@ -121,6 +121,7 @@ Public Class frmFortschreibungen
         If picExclamationHIV.Visible = True Or picExclamationAHOi.Visible = True Or picExclamationRifT.Visible = True Then
             Dim frm As New frmFortschreibungUeberschritten
             frm.ShowDialog()
+            frm.Dispose()
         End If
     End Sub
 

@@ -82,10 +82,10 @@ Partial Public Class frmMain
                     Case 0
                     Case 1
                 End Select
-                ' Only editions below 6 with EuroStattDM set and Tafelindex below 3 or above 9 are
+                ' Only editions below 6 with EuroStattDM set and Tafelindex below 4 or above 10 are
                 ' converted. The value is divided by the fixed 1.95583 DM-per-euro rate, so
                 ' 100.000 becomes about 51.129,19.
-                If .AusgabeGewaehlt < 6 And .EuroStattDM AndAlso (.Tafelindex < 3 Or .Tafelindex > 9) Then .Eingangsangabe = .Eingangsangabe / 1.95583
+                If .AusgabeGewaehlt < 6 And .EuroStattDM AndAlso (.Tafelindex < 4 Or .Tafelindex > 10) Then .Eingangsangabe = .Eingangsangabe / 1.95583
             End With
 
             ' Conversion and repetition surcharges are cleared on every table, so switching back
