@@ -66,20 +66,24 @@ Partial Public Class Honorarberechnung
     End Function
 
     Private Sub SortRecentFiles()
-        Dim toRemove As Integer = 0
+        Dim toRemove As Integer = -1
         Dim anEntry As New RecentFile
         anEntry.MRU_FileLocation = Me.UserFileName
         Try
             ' Only the first five entries are searched. If there is no match, index 0 is removed
             ' and the new entry is appended at the end. With fewer than five entries and no match,
-            ' Item throws before anything is removed.
-            For i As Integer = 0 To 4
+            ' nothing is removed and the list grows.
+            For i As Integer = 0 To Math.Min(4, RecentFiles.Count - 1)
                 If RecentFiles.Item(i).MRU_FileLocation = anEntry.MRU_FileLocation Then
                     toRemove = i
                     Exit For
                 End If
             Next
-            RecentFiles.Remove(RecentFiles(toRemove))
+            If toRemove >= 0 Then
+                RecentFiles.Remove(RecentFiles(toRemove))
+            ElseIf RecentFiles.Count >= 5 Then
+                RecentFiles.Remove(RecentFiles(0))
+            End If
             RecentFiles.Add(anEntry)
         Catch ex As Exception
             MsgBox("Fehler nach dem speichern beim Aktualisieren der zuletzt geöffneten Dateien!", MsgBoxStyle.Critical, "HOAI-Honorarrechner")
