@@ -159,13 +159,17 @@ Public Class HoaiWreq
 
             Dim response As HttpWebResponse = DirectCast(request.GetResponse(), HttpWebResponse)
 
-            request.GetResponse()
+            Try
+                request.GetResponse()
 
-            Dim strArray As String() = client.DownloadString(WebDomainHOAI).Split("."c)
+                Dim strArray As String() = client.DownloadString(WebDomainHOAI).Split("."c)
 
-            VersionVerfuegbar = strArray(0) & "." & strArray(1)
-            BuildVerfuegbar = strArray(2)
-            response.Close()
+                VersionVerfuegbar = strArray(0) & "." & strArray(1)
+                BuildVerfuegbar = strArray(2)
+            Finally
+                response.Close()
+                client.Dispose()
+            End Try
             Return True
         Catch ex As Exception
             Return False
@@ -210,20 +214,22 @@ Public Class HoaiWreq
 
             Dim buffer As Byte() = New Byte(1024) {}
 
-            Dim response As HttpWebResponse = DirectCast(request.GetResponse(), HttpWebResponse)
-            Dim fs As New FileStream(sDestinationPath & "\" & sFileName, FileMode.Create)
-            Dim reader As New BinaryReader(response.GetResponseStream())
-            Dim writer As New BinaryWriter(fs)
+            Using response As HttpWebResponse = DirectCast(request.GetResponse(), HttpWebResponse)
+                Using fs As New FileStream(sDestinationPath & "\" & sFileName, FileMode.Create)
+                    Dim reader As New BinaryReader(response.GetResponseStream())
+                    Dim writer As New BinaryWriter(fs)
 
-            Dim bytesRead As Integer
-            Do
-                bytesRead = reader.Read(buffer, 0, 1024)
-                writer.Write(buffer, 0, bytesRead)
-            Loop While bytesRead <> 0
+                    Dim bytesRead As Integer
+                    Do
+                        bytesRead = reader.Read(buffer, 0, 1024)
+                        writer.Write(buffer, 0, bytesRead)
+                    Loop While bytesRead <> 0
 
-            writer.Close()
-            reader.Close()
-            fs.Close()
+                    writer.Close()
+                    reader.Close()
+                    fs.Close()
+                End Using
+            End Using
         Catch ex As Exception
             MsgBox("Fehler beim herunterladen von Update-Dateien: " + sFileName, MsgBoxStyle.Critical, My.Resources.MsgText)
         End Try
@@ -262,8 +268,12 @@ Public Class HoaiWreq
 
             request.GetResponse()
 
-            CurrentMessage = client.DownloadString(WebDomainHOAIMessage)
-            response.Close()
+            Try
+                CurrentMessage = client.DownloadString(WebDomainHOAIMessage)
+            Finally
+                response.Close()
+                client.Dispose()
+            End Try
         Catch ex As Exception
             MsgBox("Fehler bei der Update-Nachricht.", vbExclamation, My.Resources.MsgText)
         End Try
