@@ -56,7 +56,7 @@ Public Class hoaiwreq
    Public Function ConnectToHOAI() As Boolean
 
       Dim request As HttpWebRequest
-      Dim response As HttpWebResponse
+      Dim response As HttpWebResponse = Nothing
       Dim sVerTxt As String
       Dim oServerClient As WebClient
       Dim VersionSplit() As String
@@ -74,6 +74,8 @@ Public Class hoaiwreq
 
       Catch ex As Exception
          Return False
+      Finally
+         If response IsNot Nothing Then response.Close()
       End Try
    End Function
 
@@ -92,16 +94,18 @@ Public Class hoaiwreq
    'Läd das Update herunter
    Public Sub DownloadItem(ByVal sFileName As String)
       Dim buf(1024) As Byte
-      Dim ReadIn As System.IO.BinaryReader
-      Dim WriteOut As System.IO.BinaryWriter
+      Dim ReadIn As System.IO.BinaryReader = Nothing
+      Dim WriteOut As System.IO.BinaryWriter = Nothing
+      Dim VS As System.IO.FileStream = Nothing
+      Dim response As HttpWebResponse = Nothing
 
       Dim bf As Integer
 
       Try
          Dim request As HttpWebRequest = WebRequest.Create(WebDomainHOAIAPP & sFileName)
-         Dim response As HttpWebResponse = request.GetResponse
+         response = request.GetResponse
 
-         Dim VS As New System.IO.FileStream(sDestinationPath & "\" & sFileName, IO.FileMode.Create)
+         VS = New System.IO.FileStream(sDestinationPath & "\" & sFileName, IO.FileMode.Create)
          ReadIn = New System.IO.BinaryReader(response.GetResponseStream)
          WriteOut = New System.IO.BinaryWriter(VS)
 
@@ -115,6 +119,11 @@ Public Class hoaiwreq
          VS.Close()
       Catch ex As Exception
          MsgBox("Fehler beim herunterladen von Update-Dateien: " & sFileName)
+      Finally
+         If WriteOut IsNot Nothing Then WriteOut.Close()
+         If ReadIn IsNot Nothing Then ReadIn.Close()
+         If VS IsNot Nothing Then VS.Close()
+         If response IsNot Nothing Then response.Close()
       End Try
 
    End Sub
@@ -122,7 +131,7 @@ Public Class hoaiwreq
    'Läd die PopUp Message herunter
    Public Sub DownloadMessage()
       Dim request As HttpWebRequest
-      Dim response As HttpWebResponse
+      Dim response As HttpWebResponse = Nothing
       Dim oServerClient As WebClient
       Try
          request = WebRequest.Create(WebDomainHOAIMessage)
@@ -133,6 +142,8 @@ Public Class hoaiwreq
          response.Close()
       Catch ex As Exception
          MsgBox("Fehler bei der Update-Nachricht.", MsgBoxStyle.ApplicationModal + MsgBoxStyle.Exclamation, "Web-Update")
+      Finally
+         If response IsNot Nothing Then response.Close()
       End Try
    End Sub
 
