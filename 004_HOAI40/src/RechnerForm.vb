@@ -362,6 +362,7 @@ Public Class RechnerForm
                     .mnu1977.Checked = False
                     .mnu1971.Checked = True
                     .Text = Application.ProductName & ", HOAI 1971"
+                    .chkWiederholungen.Text = "Wiederholungen (Lph. 1-7)"
 
             End Select
 
