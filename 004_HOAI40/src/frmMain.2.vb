@@ -196,6 +196,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub dgvLeistungsphasen_CellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvLeistungsphasen.CellEndEdit
+        If dgvLeistungsphasen.CurrentCellAddress.Y >= MyHonorartafel.Leistungsphasen.Count Then Exit Sub
         ' An empty cell or a lone comma would make CDbl throw, so both are treated as 0.
         If dgvLeistungsphasen.CurrentCell.Value.ToString = "" Or dgvLeistungsphasen.CurrentCell.Value.ToString = "," Then dgvLeistungsphasen.CurrentCell.Value = 0
         ' The row index is used directly as the phase index, which holds because the grid rows are
