@@ -332,6 +332,7 @@ Public Class frmOptions
     ''' there. Cancel does not undo this value.
     ''' </summary>
     Private Sub cbxHOAIAusgabe_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxHOAIAusgabe.SelectedIndexChanged
+        Dim bisherigeAusgabe As Integer = My.Settings.HOAIAusgabe
         Select Case cbxHOAIAusgabe.SelectedIndex
             Case 0 : My.Settings.HOAIAusgabe = 8
             Case 1 : My.Settings.HOAIAusgabe = 7
@@ -343,6 +344,11 @@ Public Class frmOptions
             Case 7 : My.Settings.HOAIAusgabe = 1
             Case 8 : My.Settings.HOAIAusgabe = 0
         End Select
+        ' The stored table index belongs to the list of the stored edition, so it follows the
+        ' edition when that changes.
+        If My.Settings.HOAIAusgabe <> bisherigeAusgabe Then
+            My.Settings.HOAITafel = 0
+        End If
         cbxHOAITafel.Items.Clear()
         LoadTafeln()
         ' Every list from LoadTafeln is non-empty, so index 0, the first table of the new edition,
