@@ -531,6 +531,10 @@ Partial Public Class Honorarberechnung
     ''' Loads the same twenty 2013 table routines as Load_2013.
     ''' </summary>
     Public Sub Load_2021()
+        ' The rows are German number strings ("25.565" is 25565, "0,5" is 0.5), so they are read
+        ' with the German culture whatever the thread's culture is.
+        Dim Kultur As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
+        System.Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.GetCultureInfo("de-DE")
         Try
             AddTafel2013_01()   'LPH 1-4
             AddTafel2013_02()   'LPH 5-7
@@ -564,6 +568,8 @@ Partial Public Class Honorarberechnung
 
         Catch ex As Exception
             MsgBox("Fehler beim Laden der Tafeln 2021")
+        Finally
+            System.Threading.Thread.CurrentThread.CurrentCulture = Kultur
         End Try
     End Sub
 
@@ -572,6 +578,8 @@ Partial Public Class Honorarberechnung
 #Region "Tafeln 2013"
 
     Public Sub Load_2013()
+        Dim Kultur As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
+        System.Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.GetCultureInfo("de-DE")
         Try
             AddTafel2013_01()   'LPH 1-4
             AddTafel2013_02()   'LPH 5-7
@@ -603,6 +611,8 @@ Partial Public Class Honorarberechnung
 
         Catch ex As Exception
             MsgBox("Fehler beim Laden der Tafeln 2013")
+        Finally
+            System.Threading.Thread.CurrentThread.CurrentCulture = Kultur
         End Try
     End Sub
 
@@ -611,6 +621,8 @@ Partial Public Class Honorarberechnung
 #Region "Tafeln 2009"
 
     Public Sub Load_2009()
+        Dim Kultur As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
+        System.Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.GetCultureInfo("de-DE")
         Try
             AddTafel2009_01()   'LPH 1-4
             AddTafel2009_02()   'LPH 5-7
@@ -641,6 +653,8 @@ Partial Public Class Honorarberechnung
 
         Catch ex As Exception
             MsgBox("Fehler beim Laden der Tafeln 2009")
+        Finally
+            System.Threading.Thread.CurrentThread.CurrentCulture = Kultur
         End Try
     End Sub
 

@@ -6,6 +6,10 @@ Imports System.Windows.Forms
 Partial Public Class Honorarberechnung
 
     Public Sub Load_2002()
+        ' The rows are German number strings ("25.565" is 25565, "0,5" is 0.5), so they are read
+        ' with the German culture whatever the thread's culture is.
+        Dim Kultur As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
+        System.Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.GetCultureInfo("de-DE")
         Try
             AddTafel01()
             AddTafel02()
@@ -35,6 +39,8 @@ Partial Public Class Honorarberechnung
             Next
         Catch ex As Exception
             MsgBox("Fehler beim Laden der Tafeln 2002, 96, 91")
+        Finally
+            System.Threading.Thread.CurrentThread.CurrentCulture = Kultur
         End Try
     End Sub
 
