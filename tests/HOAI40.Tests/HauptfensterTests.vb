@@ -29,6 +29,18 @@ Public Class HauptfensterTests
                        f.mnuNeu.PerformClick()
                        Assert.Equal(0, f.cbxHonorarzone.SelectedIndex)
                        Assert.Equal("70.439,00 €", f.txtGrundhonorar.Text)
+
+                       ' A rating still being typed in phase 9 of § 35 ends after New has shown the
+                       ' three phases of § 20.
+                       f.cbxParargraph.SelectedIndex = 7
+                       f.dgvLeistungsphasen.CurrentCell = f.dgvLeistungsphasen(2, 8)
+                       f.dgvLeistungsphasen.BeginEdit(True)
+                       f.dgvLeistungsphasen.EditingControl.Text = "1"
+                       MyHonorarberechnung.DataChanged = False
+                       f.mnuNeu.PerformClick()
+                       f.dgvLeistungsphasen.EndEdit()
+                       Assert.Equal(3, MyHonorartafel.Leistungsphasen.Count)
+                       Assert.Equal("70.439,00 €", f.txtGrundhonorar.Text)
                    End Sub)
     End Sub
 
@@ -135,6 +147,29 @@ Public Class HauptfensterTests
                        Assert.Equal(Format((85269 - 70439) * 1.05, "#,##0.00") & " €", f.txtBarometer.Text)
                        f.cmdReset.PerformClick()
                        Assert.Equal("0,00 €", f.txtBarometer.Text)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Optionen_AndereAusgabeBeginntBeiIhrerErstenTafel()
+        Dim f = Hauptfenster
+        Ausfuehren(Sub()
+                       Dim einstellungen = Global.HOAI40.My.Settings
+                       Dim ausgabe = einstellungen.HOAIAusgabe, tafel = einstellungen.HOAITafel
+                       Try
+                           einstellungen.HOAITafel = 19                      ' Anlage 1.4.8 (2), the last 2013 table
+                           Using dialog As New frmOptions
+                               dialog.Show()
+                               dialog.cbxHOAIAusgabe.SelectedIndex = 1        ' HOAI 2009, 18 tables
+                               dialog.Cancel_Button.PerformClick()
+                           End Using
+                           Using dialog As New frmOptions
+                               Assert.Equal("§ 20", dialog.cbxHOAITafel.Text)
+                           End Using
+                       Finally
+                           einstellungen.HOAIAusgabe = ausgabe
+                           einstellungen.HOAITafel = tafel
+                       End Try
                    End Sub)
     End Sub
 

@@ -35,6 +35,27 @@ Public Class HonorarberechnungTests
     End Sub
 
     <Fact>
+    Public Sub Ausgabe1991_TafelzeileUndEuroNurBeiWaehrungstafeln()
+        Dim b As New Honorarberechnung(6)
+        b.AusgabeGewaehlt = 4S                                  ' HOAI 1991, in DM
+        b.ShowMessages = False
+        b.TafelCurrent = Hoai2004_und_2002.Tafel_M              ' § 74, row 50.000 DM
+        With b.Honorartafeln(b.TafelCurrent)
+            .Eingangsangabe = 50000
+            Assert.Equal(10050, .Grundhonorar, 6)
+        End With
+
+        ' With Euro shown, only a table in money is converted: § 49d stays in ha, § 34 Wert not.
+        b.EuroStattDM = True
+        b.TafelCurrent = Hoai2004_und_2002.Tafel_I
+        b.Honorartafeln(b.TafelCurrent).Eingangsangabe = 50
+        Assert.Equal(9940 / 1.95583, b.Honorartafeln(b.TafelCurrent).Grundhonorar, 6)
+        b.TafelCurrent = Hoai2004_und_2002.Tafel_B_Vorplanung
+        b.Honorartafeln(b.TafelCurrent).Eingangsangabe = 100000 / 1.95583
+        Assert.Equal(610 / 1.95583, b.Honorartafeln(b.TafelCurrent).Grundhonorar, 6)
+    End Sub
+
+    <Fact>
     Public Sub BewertungNebenkostenUndMehrwertsteuer_ErgebenBruttohonorar()
         Dim b = Gebaeude2013(25000, bewertung.Mindestsatz)
         Dim t = b.Honorartafeln(b.TafelCurrent)
