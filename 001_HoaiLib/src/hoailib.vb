@@ -101,17 +101,17 @@ Partial Public Class Honorarberechnung
             Dim LogFile As String = Application.StartupPath & "\hoailib.log"
             ' The header line is written only when the file is first created.
             If Not System.IO.File.Exists(LogFile) Then
-                Dim Seltsam As System.IO.StreamWriter
-                Seltsam = System.IO.File.CreateText(LogFile)
-                Seltsam.WriteLine(CStr(Now) & ": Logfile hoailib.dll")
-                Seltsam.Flush()
-                Seltsam.Close()
+                Dim LogCreate As System.IO.StreamWriter
+                LogCreate = System.IO.File.CreateText(LogFile)
+                LogCreate.WriteLine(CStr(Now) & ": Logfile hoailib.dll")
+                LogCreate.Flush()
+                LogCreate.Close()
             End If
-            Dim Seltsam_O As System.IO.StreamWriter
-            Seltsam_O = System.IO.File.AppendText(LogFile)
-            Seltsam_O.WriteLine(CStr(Now) & ": " & entry)
-            Seltsam_O.Flush()
-            Seltsam_O.Close()
+            Dim LogAppend As System.IO.StreamWriter
+            LogAppend = System.IO.File.AppendText(LogFile)
+            LogAppend.WriteLine(CStr(Now) & ": " & entry)
+            LogAppend.Flush()
+            LogAppend.Close()
         End If
     End Sub
 
