@@ -569,7 +569,7 @@ Partial Public Class Honorarberechnung
 
             ' Returns how much the net fee rises when the billing basis grows by Zuschlag_01.
             Dim Differenz As String
-            Dim eingangsanagbe As Double = Honorartafeln(TafelCurrent).Eingangsangabe
+            Dim eingangsangabe As Double = Honorartafeln(TafelCurrent).Eingangsangabe
             Dim honorar As Double = Nettohonorar
             Dim change As Boolean = DataChanged
 
@@ -598,7 +598,7 @@ Partial Public Class Honorarberechnung
                 Differenz = CStr(Format(Nettohonorar - honorar, "#,##0.00")) & CStr(Honorartafeln(TafelCurrent).Waehrung)
 
                 With Honorartafeln(TafelCurrent)
-                    .Eingangsangabe = eingangsanagbe
+                    .Eingangsangabe = eingangsangabe
                     .DataChanged = change
                     .ShowMessages = True
                 End With
@@ -617,7 +617,7 @@ Partial Public Class Honorarberechnung
         Get
 
             Dim Differenz As String
-            Dim eingangsanagbe As Double = Honorartafeln(TafelCurrent).Eingangsangabe
+            Dim eingangsangabe As Double = Honorartafeln(TafelCurrent).Eingangsangabe
             Dim honorar As Double = Nettohonorar
             Dim change As Boolean = DataChanged
 
@@ -636,7 +636,7 @@ Partial Public Class Honorarberechnung
                 Differenz = CStr(Format(Nettohonorar - honorar, "#,##0.00")) & CStr(Honorartafeln(TafelCurrent).Waehrung)
 
                 With Honorartafeln(TafelCurrent)
-                    .Eingangsangabe = eingangsanagbe
+                    .Eingangsangabe = eingangsangabe
                     .DataChanged = change
                     .ShowMessages = True
                 End With
@@ -653,7 +653,7 @@ Partial Public Class Honorarberechnung
         Get
 
             Dim Differenz As String
-            Dim eingangsanagbe As Double = Honorartafeln(TafelCurrent).Eingangsangabe
+            Dim eingangsangabe As Double = Honorartafeln(TafelCurrent).Eingangsangabe
             Dim honorar As Double = Nettohonorar
             Dim change As Boolean = DataChanged
 
@@ -672,7 +672,7 @@ Partial Public Class Honorarberechnung
                 Differenz = CStr(Format(Nettohonorar - honorar, "#,##0.00")) & CStr(Honorartafeln(TafelCurrent).Waehrung)
 
                 With Honorartafeln(TafelCurrent)
-                    .Eingangsangabe = eingangsanagbe
+                    .Eingangsangabe = eingangsangabe
                     .DataChanged = change
                     .ShowMessages = True
                 End With
@@ -689,7 +689,7 @@ Partial Public Class Honorarberechnung
         Get
 
             Dim Differenz As String
-            Dim eingangsanagbe As Double = Honorartafeln(TafelCurrent).Eingangsangabe
+            Dim eingangsangabe As Double = Honorartafeln(TafelCurrent).Eingangsangabe
             Dim honorar As Double = Nettohonorar
             Dim change As Boolean = DataChanged
 
@@ -708,7 +708,7 @@ Partial Public Class Honorarberechnung
                 Differenz = CStr(Format(Nettohonorar - honorar, "#,##0.00")) & CStr(Honorartafeln(TafelCurrent).Waehrung)
 
                 With Honorartafeln(TafelCurrent)
-                    .Eingangsangabe = eingangsanagbe
+                    .Eingangsangabe = eingangsangabe
                     .DataChanged = change
                     .ShowMessages = True
                 End With
