@@ -339,9 +339,9 @@ Partial Public Class Honorarberechnung
                     Case 3000   '2009
                         .Honorarsatz = binReader.ReadDouble()
                     Case 4000 '2013
-                        .Honorarsatz = CDbl(binReader.ReadDouble())
+                        .Honorarsatz = binReader.ReadDouble()
                     Case 5000 '2021
-                        .Honorarsatz = CDbl(binReader.ReadDouble())
+                        .Honorarsatz = binReader.ReadDouble()
                 End Select
 
                 .Eingangsangabe = binReader.ReadDouble()
@@ -581,10 +581,10 @@ Partial Public Class Honorarberechnung
             ElseIf Honorartafeln(TafelCurrent).HOAIUeberschritten(Honorartafeln(TafelCurrent).Eingangsangabe + Zuschlag_01) = True Then
                 ' If the raised basis lies above or below the range of the table, a marker text is
                 ' returned instead of an amount.
-                Differenz = CStr("> HOAI")
+                Differenz = "> HOAI"
 
             ElseIf Honorartafeln(TafelCurrent).HOAIUnterschritten(Honorartafeln(TafelCurrent).Eingangsangabe + Zuschlag_01) = True Then
-                Differenz = CStr("< HOAI")
+                Differenz = "< HOAI"
 
             Else
                 ' The basis is raised only while the new net fee is read, with messages off.
@@ -595,7 +595,7 @@ Partial Public Class Honorarberechnung
                 ' Format follows the current culture. 1234.5 gives "1,234.50" with English
                 ' separators and "1.234,50" with German ones. The currency text follows without a
                 ' space.
-                Differenz = CStr(Format(Nettohonorar - honorar, "#,##0.00")) & CStr(Honorartafeln(TafelCurrent).Waehrung)
+                Differenz = Format(Nettohonorar - honorar, "#,##0.00") & Honorartafeln(TafelCurrent).Waehrung
 
                 With Honorartafeln(TafelCurrent)
                     .Eingangsangabe = eingangsangabe
@@ -625,15 +625,15 @@ Partial Public Class Honorarberechnung
                 Differenz = "0"
 
             ElseIf Honorartafeln(TafelCurrent).HOAIUeberschritten(Honorartafeln(TafelCurrent).Eingangsangabe + Zuschlag_02) = True Then
-                Differenz = CStr("> HOAI")
+                Differenz = "> HOAI"
 
             ElseIf Honorartafeln(TafelCurrent).HOAIUnterschritten(Honorartafeln(TafelCurrent).Eingangsangabe + Zuschlag_02) = True Then
-                Differenz = CStr("< HOAI")
+                Differenz = "< HOAI"
 
             Else
                 Honorartafeln(TafelCurrent).ShowMessages = False
                 Honorartafeln(TafelCurrent).Eingangsangabe += Zuschlag_02
-                Differenz = CStr(Format(Nettohonorar - honorar, "#,##0.00")) & CStr(Honorartafeln(TafelCurrent).Waehrung)
+                Differenz = Format(Nettohonorar - honorar, "#,##0.00") & Honorartafeln(TafelCurrent).Waehrung
 
                 With Honorartafeln(TafelCurrent)
                     .Eingangsangabe = eingangsangabe
@@ -661,15 +661,15 @@ Partial Public Class Honorarberechnung
                 Differenz = "0"
 
             ElseIf Honorartafeln(TafelCurrent).HOAIUeberschritten(Honorartafeln(TafelCurrent).Eingangsangabe + Zuschlag_03) = True Then
-                Differenz = CStr("> HOAI")
+                Differenz = "> HOAI"
 
             ElseIf Honorartafeln(TafelCurrent).HOAIUnterschritten(Honorartafeln(TafelCurrent).Eingangsangabe + Zuschlag_03) = True Then
-                Differenz = CStr("< HOAI")
+                Differenz = "< HOAI"
 
             Else
                 Honorartafeln(TafelCurrent).ShowMessages = False
                 Honorartafeln(TafelCurrent).Eingangsangabe += Zuschlag_03
-                Differenz = CStr(Format(Nettohonorar - honorar, "#,##0.00")) & CStr(Honorartafeln(TafelCurrent).Waehrung)
+                Differenz = Format(Nettohonorar - honorar, "#,##0.00") & Honorartafeln(TafelCurrent).Waehrung
 
                 With Honorartafeln(TafelCurrent)
                     .Eingangsangabe = eingangsangabe
@@ -697,15 +697,15 @@ Partial Public Class Honorarberechnung
                 Differenz = "0"
 
             ElseIf Honorartafeln(TafelCurrent).HOAIUeberschritten(Honorartafeln(TafelCurrent).Eingangsangabe + Zuschlag_04) = True Then
-                Differenz = CStr("> HOAI")
+                Differenz = "> HOAI"
 
             ElseIf Honorartafeln(TafelCurrent).HOAIUnterschritten(Honorartafeln(TafelCurrent).Eingangsangabe + Zuschlag_04) = True Then
-                Differenz = CStr("< HOAI")
+                Differenz = "< HOAI"
 
             Else
                 Honorartafeln(TafelCurrent).ShowMessages = False
                 Honorartafeln(TafelCurrent).Eingangsangabe += Zuschlag_04
-                Differenz = CStr(Format(Nettohonorar - honorar, "#,##0.00")) & CStr(Honorartafeln(TafelCurrent).Waehrung)
+                Differenz = Format(Nettohonorar - honorar, "#,##0.00") & Honorartafeln(TafelCurrent).Waehrung
 
                 With Honorartafeln(TafelCurrent)
                     .Eingangsangabe = eingangsangabe
