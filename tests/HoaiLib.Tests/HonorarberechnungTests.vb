@@ -45,7 +45,7 @@ Public Class HonorarberechnungTests
             Assert.Equal(10050, .Grundhonorar, 6)
         End With
 
-        ' With Euro shown, only a table in money is converted: § 49d stays in ha, § 34 Wert not.
+        ' With Euro shown, only a table in money is converted: § 49d stays in ha, § 34 (Wert) is converted.
         b.EuroStattDM = True
         b.TafelCurrent = Hoai2004_und_2002.Tafel_I
         b.Honorartafeln(b.TafelCurrent).Eingangsangabe = 50
