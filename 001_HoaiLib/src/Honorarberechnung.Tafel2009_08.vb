@@ -132,26 +132,26 @@ Partial Public Class Honorarberechnung
 
             'Honorartabelle ab 1.1.2009 HOAI AHO-Punkt HIV/Kom
             With .Honorarzeilen2009AHOh
-                ' This list has the same cost steps as Honorarzeilen2009AHOi. Its first value
-                ' column repeats that list row by row, from 193.673 at 2.000.000 to 2.227.237 at
-                ' 23.000.000, while the other five columns differ.
+                ' This list has the same cost steps as Honorarzeilen2009AHOi. All six value
+                ' columns grow together, from 187.601 at 2.000.000 to 1.957.682 at 23.000.000 in
+                ' the first.
                 .Add(New Honorarzeile("1.533.876", "148.535", "163.260", "182.894", "212.347", "231.982", "246.706")) 'Eckpunkt HOAI
-                .Add(New Honorarzeile("2.000.000", "193.673", "206.199", "230.920", "268.252", "292.934", "311.620")) 'Eckpunkt AHO-Formel
-                .Add(New Honorarzeile("2.500.000", "242.091", "250.950", "281.035", "326.470", "356.509", "379.250")) 'Eckpunkt AHO-Formel
-                .Add(New Honorarzeile("3.000.000", "290.509", "294.633", "329.956", "383.300", "418.567", "445.267")) 'Eckpunkt AHO-Formel
-                .Add(New Honorarzeile("3.500.000", "338.927", "337.449", "377.905", "439.001", "479.393", "509.973")) 'Eckpunkt AHO-Formel
-                .Add(New Honorarzeile("4.000.000", "387.346", "379.536", "425.038", "493.753", "539.183", "573.577")) 'Eckpunkt AHO-Formel
-                .Add(New Honorarzeile("4.500.000", "435.764", "420.996", "471.468", "547.689", "598.082", "636.233")) 'Eckpunkt AHO-Formel
-                .Add(New Honorarzeile("6.000.000", "581.018", "561.328", "628.624", "730.252", "797.443", "848.311")) 'Eckpunkt AHO
-                .Add(New Honorarzeile("8.000.000", "774.691", "748.437", "838.165", "973.669", "1.063.257", "1.131.081")) 'Eckpunkt AHO
-                .Add(New Honorarzeile("10.000.000", "968.364", "935.547", "1.047.707", "1.217.087", "1.329.071", "1.413.851")) 'Eckpunkt AHO-Formel
-                .Add(New Honorarzeile("12.000.000", "1.162.037", "1.122.656", "1.257.248", "1.460.504", "1.594.885", "1.696.621")) 'Eckpunkt AHO
-                .Add(New Honorarzeile("14.000.000", "1.355.709", "1.309.765", "1.466.789", "1.703.921", "1.860.700", "1.979.392")) 'Eckpunkt AHO
-                .Add(New Honorarzeile("16.000.000", "1.549.382", "1.496.875", "1.676.331", "1.947.339", "2.126.514", "2.262.162")) 'Eckpunkt AHO
-                .Add(New Honorarzeile("18.000.000", "1.743.055", "1.683.984", "1.885.872", "2.190.756", "2.392.328", "2.544.932")) 'Eckpunkt AHO
-                .Add(New Honorarzeile("20.000.000", "1.936.728", "1.871.093", "2.095.413", "2.434.173", "2.658.142", "2.827.702")) 'Eckpunkt AHO-Formel
-                .Add(New Honorarzeile("21.000.000", "2.033.564", "1.964.648", "2.200.184", "2.555.882", "2.791.049", "2.969.087")) 'Eckpunkt AHO
-                .Add(New Honorarzeile("23.000.000", "2.227.237", "2.151.757", "2.409.725", "2.799.299", "3.056.864", "3.251.858")) 'Eckpunkt AHO-Formel
+                .Add(New Honorarzeile("2.000.000", "187.601", "206.199", "230.920", "268.252", "292.934", "311.620")) 'Eckpunkt AHO-Formel
+                .Add(New Honorarzeile("2.500.000", "228.316", "250.950", "281.035", "326.470", "356.509", "379.250")) 'Eckpunkt AHO-Formel
+                .Add(New Honorarzeile("3.000.000", "268.059", "294.633", "329.956", "383.300", "418.567", "445.267")) 'Eckpunkt AHO-Formel
+                .Add(New Honorarzeile("3.500.000", "307.013", "337.449", "377.905", "439.001", "479.393", "509.973")) 'Eckpunkt AHO-Formel
+                .Add(New Honorarzeile("4.000.000", "345.304", "379.536", "425.038", "493.753", "539.183", "573.577")) 'Eckpunkt AHO-Formel
+                .Add(New Honorarzeile("4.500.000", "383.025", "420.996", "471.468", "547.689", "598.082", "636.233")) 'Eckpunkt AHO-Formel
+                .Add(New Honorarzeile("6.000.000", "510.700", "561.328", "628.624", "730.252", "797.443", "848.311")) 'Eckpunkt AHO
+                .Add(New Honorarzeile("8.000.000", "680.933", "748.437", "838.165", "973.669", "1.063.257", "1.131.081")) 'Eckpunkt AHO
+                .Add(New Honorarzeile("10.000.000", "851.167", "935.547", "1.047.707", "1.217.087", "1.329.071", "1.413.851")) 'Eckpunkt AHO-Formel
+                .Add(New Honorarzeile("12.000.000", "1.021.400", "1.122.656", "1.257.248", "1.460.504", "1.594.885", "1.696.621")) 'Eckpunkt AHO
+                .Add(New Honorarzeile("14.000.000", "1.191.633", "1.309.765", "1.466.789", "1.703.921", "1.860.700", "1.979.392")) 'Eckpunkt AHO
+                .Add(New Honorarzeile("16.000.000", "1.361.867", "1.496.875", "1.676.331", "1.947.339", "2.126.514", "2.262.162")) 'Eckpunkt AHO
+                .Add(New Honorarzeile("18.000.000", "1.532.099", "1.683.984", "1.885.872", "2.190.756", "2.392.328", "2.544.932")) 'Eckpunkt AHO
+                .Add(New Honorarzeile("20.000.000", "1.702.332", "1.871.093", "2.095.413", "2.434.173", "2.658.142", "2.827.702")) 'Eckpunkt AHO-Formel
+                .Add(New Honorarzeile("21.000.000", "1.787.449", "1.964.648", "2.200.184", "2.555.882", "2.791.049", "2.969.087")) 'Eckpunkt AHO
+                .Add(New Honorarzeile("23.000.000", "1.957.682", "2.151.757", "2.409.725", "2.799.299", "3.056.864", "3.251.858")) 'Eckpunkt AHO-Formel
             End With
 
             'Honorartabelle ab 1.1.2009 HOAI AHO-Punkt Kom

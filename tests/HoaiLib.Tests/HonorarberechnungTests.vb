@@ -56,6 +56,26 @@ Public Class HonorarberechnungTests
     End Sub
 
     <Fact>
+    Public Sub Ausgabe2009_AhoHomogen_ZoneIWaechstWieIhreObergrenze()
+        ' AHO homogen (4) scales a row's columns together: zone I's minimum keeps its ratio to
+        ' the maximum of the table's last row, 148.535 : 163.260 in § 39, 1.459.117 : 1.621.426 in § 34.
+        Dim b As New Honorarberechnung(7)
+        b.AusgabeGewaehlt = HOAIBroschuere.Beschluesse_2010
+        b.ShowMessages = False
+        For Each fall In {(Hoai2009.Tafel_H, 3500000.0, 307013.0, 337449.0), (Hoai2009.Tafel_G, 75000000.0, 3895718.0, 4329069.0)}
+            b.TafelCurrent = fall.Item1
+            With b.Honorartafeln(b.TafelCurrent)
+                .ShowMessages = False
+                .FortschreibungGewaehlt = 4
+                .Zone = 0
+                .Eingangsangabe = fall.Item2
+                Assert.Equal(fall.Item3, .HonorarMindestsatz, 6)
+                Assert.Equal(fall.Item4, .HonorarHoechstsatz, 6)
+            End With
+        Next
+    End Sub
+
+    <Fact>
     Public Sub BewertungNebenkostenUndMehrwertsteuer_ErgebenBruttohonorar()
         Dim b = Gebaeude2013(25000, bewertung.Mindestsatz)
         Dim t = b.Honorartafeln(b.TafelCurrent)
