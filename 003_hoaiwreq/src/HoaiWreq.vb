@@ -232,6 +232,8 @@ Public Class HoaiWreq
             End Using
         Catch ex As Exception
             MsgBox("Fehler beim herunterladen von Update-Dateien: " + sFileName, MsgBoxStyle.Critical, My.Resources.MsgText)
+            File.Delete(sDestinationPath & "\" & sFileName)
+            Throw
         End Try
 
     End Sub

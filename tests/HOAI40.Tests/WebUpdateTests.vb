@@ -19,6 +19,21 @@ Public Class WebUpdateTests
         Assert.True(File.Exists(ziel))
         update.DownloadMessage()
         Assert.StartsWith("Update auf Version 5.0.9", update.CurrentMessage)
+
+        ' A file the server cannot send stops the update and leaves no file behind; the
+        ' message box it shows is closed from this thread's message loop.
+        ziel = Path.Combine(My.Application.Info.DirectoryPath, "fehlt.dl_")
+        File.WriteAllText(ziel, "alt")
+        Using schliessen As New Windows.Forms.Timer With {.Interval = 300}
+            AddHandler schliessen.Tick, Sub()
+                                            For Each f As Windows.Forms.Form In New ArrayList(Windows.Forms.Application.OpenForms)
+                                                If Not f.InvokeRequired Then f.Close()
+                                            Next
+                                        End Sub
+            schliessen.Start()
+            Assert.ThrowsAny(Of Exception)(Sub() update.DownloadItem("fehlt.dl_"))
+        End Using
+        Assert.False(File.Exists(ziel))
     End Sub
 
 End Class
