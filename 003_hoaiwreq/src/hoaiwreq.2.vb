@@ -35,10 +35,10 @@ Public Class hoaiwreq
       End Set
    End Property
 
-   Private Const WebDomainMelraRo As String = "http://www.vendor.example"
-   Private Const WebDomainHOAI As String = "http://www.vendor.example/versionen/hoai_honorarrechner40/version.txt"
-   Private Const WebDomainHOAIAPP As String = "http://www.vendor.example/versionen/hoai_honorarrechner40/"
-   Private Const WebDomainHOAIMessage As String = "http://www.vendor.example/versionen/hoai_honorarrechner40/message.txt"
+   Private Const WebDomainMelraRo As String = "https://www.vendor.example"
+   Private Const WebDomainHOAI As String = "https://www.vendor.example/versionen/hoai_honorarrechner40/version.txt"
+   Private Const WebDomainHOAIAPP As String = "https://www.vendor.example/versionen/hoai_honorarrechner40/"
+   Private Const WebDomainHOAIMessage As String = "https://www.vendor.example/versionen/hoai_honorarrechner40/message.txt"
 
    Public Function ConnectToMelraro() As Boolean
       Try
