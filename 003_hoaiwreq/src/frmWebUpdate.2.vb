@@ -44,68 +44,73 @@ Public Class frmWebUpdate
                     Me.pcbUpdateDownloaden.Image = My.Resources.Compile_Run
 
                     Me.Refresh()
-                    Dim InstartingUpdate As hoaiwreq = Me.MyHOAIWebUpdate
+                    Try
+                        Dim InstartingUpdate As hoaiwreq = Me.MyHOAIWebUpdate
 
-                    InstartingUpdate.DownloadItem("hoai40.ch_")
+                        InstartingUpdate.DownloadItem("hoai40.ch_")
 
-                    Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 1)
+                        Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 1)
 
-                    Me.Refresh()
-                    InstartingUpdate.DownloadItem("hoai2013.ch_")
+                        Me.Refresh()
+                        InstartingUpdate.DownloadItem("hoai2013.ch_")
 
-                    Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 2)
+                        Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 2)
 
-                    Me.Refresh()
-                    InstartingUpdate.DownloadItem("hoai2009.ch_")
+                        Me.Refresh()
+                        InstartingUpdate.DownloadItem("hoai2009.ch_")
 
-                    Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 2)
+                        Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 2)
 
-                    Me.Refresh()
-                    InstartingUpdate.DownloadItem("hoai2002.ch_")
+                        Me.Refresh()
+                        InstartingUpdate.DownloadItem("hoai2002.ch_")
 
-                    Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 2)
+                        Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 2)
 
 
-                    Me.Refresh()
-                    InstartingUpdate.DownloadItem("hoailib.dl_")
+                        Me.Refresh()
+                        InstartingUpdate.DownloadItem("hoailib.dl_")
 
-                    Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 4)
+                        Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 4)
 
-                    Me.Refresh()
-                    InstartingUpdate.DownloadItem("hoaiwreq.dl_")
+                        Me.Refresh()
+                        InstartingUpdate.DownloadItem("hoaiwreq.dl_")
 
-                    Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 5)
-                    Me.Refresh()
-                    InstartingUpdate.DownloadItem("Microsoft.Office.Interop.Excel.dl_")
+                        Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 5)
+                        Me.Refresh()
+                        InstartingUpdate.DownloadItem("Microsoft.Office.Interop.Excel.dl_")
 
-                    Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 6)
-                    Me.Refresh()
-                    InstartingUpdate.DownloadItem("Microsoft.Office.Interop.Word.dl_")
+                        Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 6)
+                        Me.Refresh()
+                        InstartingUpdate.DownloadItem("Microsoft.Office.Interop.Word.dl_")
 
-                    Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 7)
-                    Me.Refresh()
-                    InstartingUpdate.DownloadItem("Microsoft.Vbe.Interop.dl_")
+                        Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 7)
+                        Me.Refresh()
+                        InstartingUpdate.DownloadItem("Microsoft.Vbe.Interop.dl_")
 
-                    Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 8)
-                    Me.Refresh()
-                    InstartingUpdate.DownloadItem("office.dl_")
+                        Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 8)
+                        Me.Refresh()
+                        InstartingUpdate.DownloadItem("office.dl_")
 
-                    Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 9)
+                        Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 9)
 
-                    Me.Refresh()
-                    InstartingUpdate.DownloadItem("hoai40.ex_")
+                        Me.Refresh()
+                        InstartingUpdate.DownloadItem("hoai40.ex_")
 
-                    Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 10)
+                        Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 10)
 
-                    Me.Refresh()
-                    InstartingUpdate.DownloadItem("hoairepl.ex_")
+                        Me.Refresh()
+                        InstartingUpdate.DownloadItem("hoairepl.ex_")
 
-                    Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 11)
+                        Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 11)
 
-                    Me.Refresh()
-                    InstartingUpdate.DownloadItem("hoaifile.ic_")
+                        Me.Refresh()
+                        InstartingUpdate.DownloadItem("hoaifile.ic_")
 
-                    Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 12)
+                        Me.ProgressBar3.Value = ((Me.ProgressBar3.Maximum / 14) * 12)
+                    Catch ex As Exception
+                        Me.OK_Button.Text = "Abbruch"
+                        Exit Sub
+                    End Try
 
                     Me.Refresh()
 

@@ -119,6 +119,9 @@ Public Class hoaiwreq
          VS.Close()
       Catch ex As Exception
          MsgBox("Fehler beim herunterladen von Update-Dateien: " & sFileName)
+         If VS IsNot Nothing Then VS.Close()
+         File.Delete(sDestinationPath & "\" & sFileName)
+         Throw
       Finally
          If WriteOut IsNot Nothing Then WriteOut.Close()
          If ReadIn IsNot Nothing Then ReadIn.Close()
