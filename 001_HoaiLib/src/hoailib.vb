@@ -119,6 +119,9 @@ Partial Public Class Honorarberechnung
 End Class
 
 
+''' <summary>
+''' Holds the path exactly as assigned; null or empty is accepted.
+''' </summary>
 Public Class RecentFile
     Private mMRU_FileLocation As String
     Public Property MRU_FileLocation() As String
