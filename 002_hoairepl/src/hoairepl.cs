@@ -119,6 +119,7 @@ namespace hoairepl
                         catch (Exception ex)
                         {
                             Interaction.MsgBox("Fehler beim ersetzen von Dateien", MsgBoxStyle.Information, "Web-Update");
+                            return;
                         }
 
                         Interaction.MsgBox("HOAI-Honorarrechner wurde aktualisiert", MsgBoxStyle.Information, "Web-Update");
